@@ -44,6 +44,13 @@ Public Class Form1
 
         Static fa As New System.Drawing.FontFamily("FXI3 TT", ss)
         Static fo As New System.Drawing.Font(fa, 10, FontStyle.Regular, GraphicsUnit.Pixel)
+        ' libgdiplus (Mono) cannot measure a font from a PrivateFontCollection; the font of the
+        ' same family name serves there.
+        Try
+            fo.GetHeight()
+        Catch ex As ArgumentException
+            fo = New System.Drawing.Font(fa.Name, 10, FontStyle.Regular, GraphicsUnit.Pixel)
+        End Try
         '====================================
         For i = 0 To 9
             Dim t As New TextBox()
