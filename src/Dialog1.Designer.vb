@@ -35,9 +35,9 @@ Partial Class Dialog1
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(130, 12)
+        Me.TextBox1.Location = New System.Drawing.Point(140, 12)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox1.Size = New System.Drawing.Size(140, 20)
         Me.TextBox1.TabIndex = 0
         '
         'CheckBox1
