@@ -392,8 +392,8 @@ savefile:
     Private Sub ConvDecToFxi(ByVal filesource As String, ByVal filedest As String)
         CreateFxiDico()
 
-        Dim fs As New StreamReader(filesource, System.Text.Encoding.Default)
-        Dim ftemp As New StreamWriter(filedest, False, System.Text.Encoding.Default) 'ex: "c:\dec2.txt"
+        Dim fs As New StreamReader(filesource, System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage))
+        Dim ftemp As New StreamWriter(filedest, False, System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage)) 'ex: "c:\dec2.txt"
 
         Dim strtemp As String
         Dim i As Integer
@@ -445,7 +445,7 @@ savefile:
     Private Sub createfxi(ByVal filesource As String, ByVal filedest As String, ByVal name As String)
         Dim s, s2 As String
         Dim fs As New StreamReader(filesource, System.Text.Encoding.Default)
-        Dim fout As New StreamWriter(Application.StartupPath & "/temp2.txt", False, System.Text.Encoding.Default) 'ex: "c:\dec2.txt"
+        Dim fout As New StreamWriter(Application.StartupPath & "/temp2.txt", False, System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage)) 'ex: "c:\dec2.txt"
 
         s2 = fs.ReadToEnd
         ' Replacements run over the whole program, quoted page text included.
