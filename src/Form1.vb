@@ -266,6 +266,7 @@ Public Class Form1
     Private Function open()
         Try
             page = 0
+            Tree.SelectedNode = Tree.Nodes(0)
 
             Dim ds As New DataSet
             ' Expects the layout written by enregistre: one table of 11 rows, ten items read per
