@@ -449,10 +449,11 @@ savefile:
         Dim fout As New StreamWriter(Application.StartupPath & "/temp2.txt", False, System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage)) 'ex: "c:\dec2.txt"
 
         s2 = fs.ReadToEnd
+        ' Runs before replace, so each program line ends with a bare CR and the Chr(10) that
+        ' replace gives Û stays.
+        s2 = s2.Replace(vbLf, "")
         ' Replacements run over the whole program, quoted page text included.
         s2 = replace(s2)
-        ' Runs after replace, so each program line ends with a bare CR.
-        s2 = s2.Replace(vbLf, "")
 
         ' The name is cut to eight characters so the 255 padding counts below never go negative.
         If name.Length > 8 Then name = name.Substring(0, 8)
@@ -606,6 +607,8 @@ savefile:
 
         'creation programme fx et écriture
         Dim fprog As New StreamWriter(file, False, System.Text.Encoding.Unicode)
+        ' Program lines end with CR LF, whatever the system's own line end.
+        fprog.NewLine = vbCrLf
         fprog.WriteLine("Lbl A")
         fprog.WriteLine("Cls")
         For i As Integer = 1 To 10
