@@ -283,12 +283,14 @@ Public Class Form1
 
             progname = Path.GetFileNameWithoutExtension(filename)
             Me.Text = progname
+            saved = 1
 
         Catch
             MsgBox("Impossible d'ouvrir ce fichier, il est peut être endommagé ou de type incorrect.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
+            ' Drops the partial data and the file's name, so no save writes over that file.
+            nouveau()
         Finally
         End Try
-        saved = 1
         modified = 0
         Return 1
     End Function

@@ -142,6 +142,28 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub FileThatIsNotACourseLeavesNoNameToSaveOver()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "pas un cours.ccr")
+        IO.File.WriteAllText(file, "pas un cours")
+        Using f = Shown(), closer As New Timer With {.Interval = 200}
+            Lines(f)(0).Text = "Intro"
+            SetMember(f, "saved", 1)
+            SetMember(f, "filename", file)
+            ' Closes the error message as a user would.
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.OfType(Of Form)().Where(Function(o) o.Modal).ToArray()
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            Run(f, "open")
+            Assert.Equal(0, Member(f, "saved"))
+            Assert.NotEqual(file, Member(f, "filename"))
+            Assert.Equal("Page 0", Lines(f)(0).Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AboutBoxShowsAndClosesWithOk()
         Using f = Shown()
             f.ÀproposdeToolStripMenuItem.PerformClick()
