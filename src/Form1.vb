@@ -344,6 +344,7 @@ savefile:
         ds.WriteXml(filename)
 
         saved = 1
+        modified = 0
         Return 1
     End Function
 
