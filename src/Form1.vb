@@ -718,6 +718,7 @@ savefile:
                 g.DrawString("Press [EXE] to go to menu", txt(1).Font, Brushes.Black, 0, 109)
             End If
         Next
+        Pen.Dispose()
     End Sub
 
     Private Sub btcopyprog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
