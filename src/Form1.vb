@@ -359,6 +359,8 @@ savefile:
     End Function
 
     Private fxitodec(255) As Integer, dectofxi(255) As Integer
+    ' The code page that Chr and Asc use: the .FXI files hold one byte per character.
+    Private ansi As System.Text.Encoding = System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage)
 
     Private Sub CreateFxiDico()
         Dim Offset As Integer = 24
@@ -396,8 +398,8 @@ savefile:
     Private Sub ConvDecToFxi(ByVal filesource As String, ByVal filedest As String)
         CreateFxiDico()
 
-        Dim fs As New StreamReader(filesource, System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage))
-        Dim ftemp As New StreamWriter(filedest, False, System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage)) 'ex: "c:\dec2.txt"
+        Dim fs As New StreamReader(filesource, ansi)
+        Dim ftemp As New StreamWriter(filedest, False, ansi) 'ex: "c:\dec2.txt"
 
         Dim strtemp As String
         Dim i As Integer
@@ -449,7 +451,7 @@ savefile:
     Private Sub createfxi(ByVal filesource As String, ByVal filedest As String, ByVal name As String)
         Dim s, s2 As String
         Dim fs As New StreamReader(filesource, System.Text.Encoding.Default)
-        Dim fout As New StreamWriter(Application.StartupPath & "/temp2.txt", False, System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage)) 'ex: "c:\dec2.txt"
+        Dim fout As New StreamWriter(Application.StartupPath & "/temp2.txt", False, ansi) 'ex: "c:\dec2.txt"
 
         s2 = fs.ReadToEnd
         ' Runs before replace, so each program line ends with a bare CR and the Chr(10) that
