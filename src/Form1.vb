@@ -81,8 +81,8 @@ Public Class Form1
                 With b
                     .Size = New Size(47, 26)
                     'colone,ligne=i*nbligne+j
-                    If (i * (bt.GetUpperBound(1) - 0) + (j)) < caracteres.Split("|"c).GetUpperBound(0) Then
-                        .Text = caracteres.Split("|"c)(i * (bt.GetUpperBound(1) - 0) + (j))
+                    If i * bt.GetUpperBound(1) + j < caracteres.Split("|"c).GetUpperBound(0) Then
+                        .Text = caracteres.Split("|"c)(i * bt.GetUpperBound(1) + j)
                         .TabIndex = 12 + i
                     Else
                         .Visible = False
