@@ -501,13 +501,13 @@ savefile:
         ' 65487 characters.
         temp = Hex(s2.Length + 48 + 1)
         ' Left-pads with the character "0", since st(48, n) repeats Asc("0").
-        temp = st(Asc(CStr(0)), 4 - temp.Length) + temp
+        temp = st(Asc("0"), 4 - temp.Length) + temp
         ext = ext + Chr(Val("&h" + temp.Substring(2, 2))) + Chr(Val("&h" + temp.Substring(0, 2)))
         ext = ext + "TXT" + st(0, 1) + "PG"
         ' Eight hex digits of the text length plus 3, written high byte first. 100 characters give
         ' 00 00 00 67.
         temp = Hex(s2.Length + 2 + 1)
-        temp = st(Asc(CStr(0)), 8 - temp.Length) + temp
+        temp = st(Asc("0"), 8 - temp.Length) + temp
         temp = Chr(Val("&h" + temp.Substring(0, 2))) + Chr(Val("&h" + temp.Substring(2, 2))) + Chr(Val("&h" + temp.Substring(4, 2))) + Chr(Val("&h" + temp.Substring(6, 2)))
         ext = ext + temp
         ext = ext + name
