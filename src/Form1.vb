@@ -160,10 +160,9 @@ Public Class Form1
     End Sub
 
     Private Sub btsaveas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnregistrersousToolStripMenuItem.Click, EnregistrersousToolStripButton.Click
-        Dim r As Object = enregistresous()
         ' Marking the project as saved makes enregistre write to the chosen name instead of asking
         ' again.
-        If r = 1 Then
+        If enregistresous() = 1 Then
             saved = 1
             enregistre()
         End If
@@ -305,9 +304,7 @@ Public Class Form1
             GoTo savefile
         End If
 
-        Dim r As Object = enregistresous()
-
-        If r = 0 Then
+        If enregistresous() = 0 Then
             Return 0
         End If
 
