@@ -707,7 +707,6 @@ savefile:
     Private Sub PictureBox1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint
 
         Dim g As Graphics = e.Graphics
-        Dim Pen As New System.Drawing.Pen(Color.Red)
         For i As Integer = 0 To 9
             If page = 0 Then
                 ' Preview lines are 12 px apart, and the timer repaints so edits show up.
@@ -717,7 +716,6 @@ savefile:
                 g.DrawString("Press [EXE] to go to menu", txt(1).Font, Brushes.Black, 0, 109)
             End If
         Next
-        Pen.Dispose()
     End Sub
 
     Private Sub btcopyprog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
